@@ -62,7 +62,7 @@ Public Class Human
 
 
 
-    Private mintAddressLength As String = ""
+    Private mstrAddressLength As String = ""
 
     Private mintLength As Integer
 
@@ -73,7 +73,7 @@ Public Class Human
     Public Sub New(ByVal intLength As Integer)
         ' The length is kept as text, so 40 is stored as "40". The other length fields are not
         ' changed by it.
-        Me.mintAddressLength = CStr(intLength)
+        Me.mstrAddressLength = CStr(intLength)
     End Sub
     ''' <summary>
     ''' Defaults to True until a caller assigns False.
