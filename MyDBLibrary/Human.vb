@@ -89,7 +89,7 @@ Public Class Human
     End Property
 
     ''' <summary>
-    ''' FristName property
+    ''' FirstName property
     ''' </summary>
     Public Property pstrFirstName() As String
         Set(ByVal Value As String)
